@@ -1,0 +1,18 @@
+using System.Runtime.CompilerServices;
+using System.Runtime.InteropServices;
+
+namespace MXCTRLLib
+{
+	/// <summary>
+	/// Invoke runs this command on the item it came from.
+	/// </summary>
+	[ComImport]
+	[Guid("8A1ADCE5-A7A7-4E27-BF4B-EDCC284D9AE6")]
+	[TypeLibType((short)0x1040)]
+	public interface ImxMenuCommand
+	{
+		[DispId(3)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		void Invoke();
+	}
+}
