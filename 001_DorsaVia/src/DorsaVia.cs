@@ -229,6 +229,14 @@ namespace DorsaVia
         
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void WriteLog([MarshalAs(UnmanagedType.BStr)] string Source, [ComAliasName("DorsaVia.LogType")] LogType Logging, [MarshalAs(UnmanagedType.BStr)] string LogMessage);
+        
+        public virtual extern event IIOEvents_SRQEventHandler SRQ;
+        
+        public virtual extern event IIOEvents_ErrorEventHandler Error;
+        
+        public virtual extern event IIOEvents_TraceEventHandler Trace;
+        
+        public virtual extern event IIOEvents_BusInterruptEventHandler BusInterrupt;
     }
     
     /// <summary>

@@ -198,5 +198,13 @@ namespace DorsaVia {
         /// <param name="LogMessage">Data String</param>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern void WriteLog([System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] string Source, [System.Runtime.InteropServices.ComAliasNameAttribute("DorsaVia.LogType")] DorsaVia.LogType Logging, [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] string LogMessage);
+        
+        public virtual extern event DorsaVia.IIOEvents_SRQEventHandler SRQ;
+        
+        public virtual extern event DorsaVia.IIOEvents_ErrorEventHandler Error;
+        
+        public virtual extern event DorsaVia.IIOEvents_TraceEventHandler Trace;
+        
+        public virtual extern event DorsaVia.IIOEvents_BusInterruptEventHandler BusInterrupt;
     }
 }

@@ -331,7 +331,7 @@ namespace DATABASETREELib {
         /// same cleanup does not run a second time from the GC.
         /// </summary>
         public void Dispose() {
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             System.GC.SuppressFinalize(this);
         }
     }
@@ -365,6 +365,16 @@ namespace DATABASETREELib {
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall, MethodCodeType=System.Runtime.CompilerServices.MethodCodeType.Runtime)]
         [System.Runtime.InteropServices.PreserveSigAttribute()]
         public virtual extern int GetSelected([System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Struct)] ref object typ, [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Struct)] ref object ServerName);
+        
+        public virtual extern event _DDatabaseTreeEvents_NewEventHandler New;
+        
+        public virtual extern event _DDatabaseTreeEvents_PropertiesEventHandler Properties;
+        
+        public virtual extern event _DDatabaseTreeEvents_DeleteEventHandler Delete;
+        
+        public virtual extern event _DDatabaseTreeEvents_doubleClickEventHandler doubleClick;
+        
+        public virtual extern event _DDatabaseTreeEvents_RenameEventHandler Rename;
     }
     
     /// <summary>

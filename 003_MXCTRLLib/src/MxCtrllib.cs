@@ -42,6 +42,8 @@ namespace MXCTRLLib
         public virtual extern void ShowView
         (
             [ComAliasName("MXCTRLLib.mxView")] mxView view);
+
+        public virtual extern event _ImxuViewerEvents_SelectionChangedEventHandler SelectionChanged;
     }
 
     #region Helper Interfaces

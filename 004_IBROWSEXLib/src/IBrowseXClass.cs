@@ -215,5 +215,21 @@ namespace IBROWSEXLib
         [DispId(-552)]
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         public virtual extern void AboutBox();
+
+        public virtual extern event _DIBrowseXEvents_ElementMarkedEventHandler ElementMarked;
+        public virtual extern event _DIBrowseXEvents_ElementUnmarkedEventHandler ElementUnmarked;
+        public virtual extern event _DIBrowseXEvents_ErrorOccuredEventHandler ErrorOccured;
+        public virtual extern event _DIBrowseXEvents_ElementDoubleClickedEventHandler ElementDoubleClicked;
+        public virtual extern event _DIBrowseXEvents_ElementSelectedEventHandler ElementSelected;
+        public virtual extern event _DIBrowseXEvents_ElementUnselectedEventHandler ElementUnselected;
+        public virtual extern event _DIBrowseXEvents_ElementDeletedEventHandler ElementDeleted;
+        public virtual extern event _DIBrowseXEvents_ElementNewEventHandler ElementNew;
+        public virtual extern event _DIBrowseXEvents_HelpClickedEventHandler HelpClicked;
+        public virtual extern event _DIBrowseXEvents_ElementChildrenGetEventHandler ElementChildrenGet;
+        public virtual extern event _DIBrowseXEvents_FilterLoadEventHandler FilterLoad;
+        public virtual extern event _DIBrowseXEvents_ElementFocusedEventHandler ElementFocused;
+        public virtual extern event _DIBrowseXEvents_ElementKeyDownEventHandler ElementKeyDown;
+        public virtual extern event _DIBrowseXEvents_ContextMenuShowEventHandler ContextMenuShow;
+        public virtual extern event _DIBrowseXEvents_ContextMenuSelectedEventHandler ContextMenuSelected;
     }
 }
