@@ -408,7 +408,6 @@ Public Class Form1
         If InStr(LCase(Command()), "testmode") Then
             TestMode = True
         End If
-        TestMode = True
         ' Units and ComPortSel must be read before the labels are relabelled and before the port
         ' is opened.
         ReadIniFile()   ' Get configuration info
