@@ -30,8 +30,14 @@ static int modem_bits;
 static unsigned char frame[12];
 static struct timespec opened;
 
-static int open_port(const char *path, int flags, mode_t mode,
-                     int (*real_open)(const char *, int, ...)) {
+int open(const char *path, int flags, ...) {
+  static int (*real_open)(const char *, int, ...);
+  if (real_open == NULL)
+    real_open = dlsym(RTLD_NEXT, "open");
+  va_list args;
+  va_start(args, flags);
+  mode_t mode = (flags & (O_CREAT | O_TMPFILE)) ? va_arg(args, mode_t) : 0;
+  va_end(args);
   const char *name = getenv("ECU_PORT");
   if (name == NULL || strcmp(path, name) != 0)
     return real_open(path, flags, mode);
@@ -50,35 +56,13 @@ static int open_port(const char *path, int flags, mode_t mode,
   int master = posix_openpt(O_RDWR | O_NOCTTY);
   if (master < 0 || grantpt(master) != 0 || unlockpt(master) != 0)
     return -1;
-  int fd = real_open(ptsname(master), flags | O_NOCTTY, 0);
+  int fd = real_open(ptsname(master), flags | O_NOCTTY);
   if (fd >= 0) {
     port_fd = fd;
     modem_bits = 0;
     clock_gettime(CLOCK_MONOTONIC, &opened);
   }
   return fd;
-}
-
-int open(const char *path, int flags, ...) {
-  static int (*real_open)(const char *, int, ...);
-  if (real_open == NULL)
-    real_open = dlsym(RTLD_NEXT, "open");
-  va_list args;
-  va_start(args, flags);
-  mode_t mode = (flags & (O_CREAT | O_TMPFILE)) ? va_arg(args, mode_t) : 0;
-  va_end(args);
-  return open_port(path, flags, mode, real_open);
-}
-
-int open64(const char *path, int flags, ...) {
-  static int (*real_open64)(const char *, int, ...);
-  if (real_open64 == NULL)
-    real_open64 = dlsym(RTLD_NEXT, "open64");
-  va_list args;
-  va_start(args, flags);
-  mode_t mode = (flags & (O_CREAT | O_TMPFILE)) ? va_arg(args, mode_t) : 0;
-  va_end(args);
-  return open_port(path, flags, mode, real_open64);
 }
 
 int close(int fd) {
