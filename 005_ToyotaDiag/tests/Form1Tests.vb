@@ -36,7 +36,7 @@ Public Class Form1Tests
             Dim Ticker As New Timer With {.Interval = 20}
             AddHandler Ticker.Tick, Sub()
                                         Seen.Add(Shown(Form))
-                                        If Shown(Form) = Expected Or Waited.Elapsed.TotalMilliseconds > 4 * FrameBits * Form1.BitTime Then
+                                        If Seen.Last() = Expected Or Waited.Elapsed.TotalMilliseconds > 4 * FrameBits * Form1.BitTime Then
                                             Ticker.Stop()
                                             StartStop.PerformClick()
                                         End If
