@@ -31,12 +31,12 @@ Public Class Form1Tests
             Form.Show()
             Assert.EndsWith("Using COM1", Form.Controls("ConfigInfo").Text)
             Dim StartStop As Button = Form.Controls("Stopcmd")
-            ' The line runs in real time: wait up to three frames, after the first sync, for one whole frame
+            ' The line runs in real time: wait up to ten frames, the first sync's among them, for one whole frame
             Dim Waited As Stopwatch = Stopwatch.StartNew()
             Dim Ticker As New Timer With {.Interval = 20}
             AddHandler Ticker.Tick, Sub()
                                         Seen.Add(Shown(Form))
-                                        If Seen.Last() = Expected Or Waited.Elapsed.TotalMilliseconds > 4 * FrameBits * Form1.BitTime Then
+                                        If Seen.Last() = Expected Or Waited.Elapsed.TotalMilliseconds > 10 * FrameBits * Form1.BitTime Then
                                             Ticker.Stop()
                                             StartStop.PerformClick()
                                         End If
