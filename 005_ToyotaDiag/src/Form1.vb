@@ -84,9 +84,10 @@ Public Class Form1
             ACSwON = (ByteB And 4) >> 2
             DiagCodeSet = (ByteB And 32) >> 5
 
-            ' Below 100 RPM the fuel rate is near or at zero, and dividing by it would blow up the
-            ' reading. The result is distance per unit of fuel (mpg or km/L).
-            If Rpm >= 100 Then
+            ' Below 100 RPM, or with the injectors shut while coasting, the fuel rate is near or at
+            ' zero, and dividing by it would blow up the reading. The result is distance per unit of
+            ' fuel (mpg or km/L).
+            If Rpm >= 100 And Injector > 0 Then
                 FuelInst = Speed / FuelperHour(Rpm, Injector)
             Else
                 FuelInst = 0
@@ -99,7 +100,10 @@ Public Class Form1
             ' 2 / 3600 = 0.033 miles.
             DistTrip = DistTrip + ((Speed * (NewTime - StopWatch2ElapTime)) / 3600)
             FuelConsumed = FuelConsumed + ((FuelperHour(Rpm, Injector) * (NewTime - StopWatch2ElapTime)) / 3600)
-            FuelTrip = DistTrip / FuelConsumed
+            ' The trip figure stays at zero until some fuel has been used.
+            If FuelConsumed > 0 Then
+                FuelTrip = DistTrip / FuelConsumed
+            End If
             StopWatch2ElapTime = NewTime
 
             InjectorTxt.Text = Format(Injector, "#0.00")

@@ -21,37 +21,54 @@ Public Class Form1Tests
         Return String.Join("|", Names.Select(Function(Name) Form.Controls(Name).Text))
     End Function
 
+    ' Starts reading, and stops once the form shows Expected or the wait is over; returns what it showed each tick
+    Private Function ReadUntilShown(ByVal Form As Form1, ByVal Expected As String) As List(Of String)
+        Dim Seen As New List(Of String)
+        Dim StartStop As Button = Form.Controls("Stopcmd")
+        ' The line runs in real time: wait up to ten frames, the first sync's among them, for one whole frame
+        Dim Waited As Stopwatch = Stopwatch.StartNew()
+        Dim Ticker As New Timer With {.Interval = 20}
+        AddHandler Ticker.Tick, Sub()
+                                    Seen.Add(Shown(Form))
+                                    If Seen.Last() = Expected Or Waited.Elapsed.TotalMilliseconds > 10 * FrameBits * Form1.BitTime Then
+                                        Ticker.Stop()
+                                        StartStop.PerformClick()
+                                    End If
+                                End Sub
+        Ticker.Start()
+        StartStop.PerformClick()                ' returns once the stop click has ended the read loop
+        Return Seen
+    End Function
+
     <Fact>
     Public Sub StartReadsTheFrameAndDataLogWritesIt()
         Dim Folder As String = NewWorkFolder("COM1")
         Dim Expected As String = "1000|49.6|84.0|25.0|65.0|10.0|3.00|Cold Start On|WarmUp Off|Start Off|Throttle Open|A/C On|No Diag Codes"
-        Dim Seen As New List(Of String)
         Using Form As New Form1
             Form.LogFileName = Path.Combine(Folder, "log.csv")
             Form.Show()
             Assert.EndsWith("Using COM1", Form.Controls("ConfigInfo").Text)
-            Dim StartStop As Button = Form.Controls("Stopcmd")
-            ' The line runs in real time: wait up to ten frames, the first sync's among them, for one whole frame
-            Dim Waited As Stopwatch = Stopwatch.StartNew()
-            Dim Ticker As New Timer With {.Interval = 20}
-            AddHandler Ticker.Tick, Sub()
-                                        Seen.Add(Shown(Form))
-                                        If Seen.Last() = Expected Or Waited.Elapsed.TotalMilliseconds > 10 * FrameBits * Form1.BitTime Then
-                                            Ticker.Stop()
-                                            StartStop.PerformClick()
-                                        End If
-                                    End Sub
             CType(Form.Controls("StrtStopDataLog"), Button).PerformClick()
-            Ticker.Start()
-            StartStop.PerformClick()            ' returns once the stop click has ended the read loop
-            Assert.Contains(Expected, Seen)
-            Assert.Equal("Start Reading Diag Port", StartStop.Text)
+            Assert.Contains(Expected, ReadUntilShown(Form, Expected))
+            Assert.Equal("Start Reading Diag Port", Form.Controls("Stopcmd").Text)
             Assert.Equal("Stopped", Form.Controls("RunStopInd").Text)
         End Using
         Dim Log() As String = File.ReadAllLines(Path.Combine(Folder, "log.csv"))
         Assert.Single(Log.Where(Function(Line) Line.StartsWith("""Timer""")))
         Assert.StartsWith("""Timer"",""Date"",""Time"",""Rpm"",""MPH"",""ECT""", Log(0))
         Assert.Contains(Log.Skip(1), Function(Row) String.Join(",", Row.Split(","c).Skip(3).Take(13)) = "1000,49.6,83.9984,25,65,10,3,1,0,0,0,1,0")
+    End Sub
+
+    <Fact>
+    Public Sub WithTheFuelCutEconomyShowsZeroNotInfinity()
+        NewWorkFolder("COM1")
+        File.WriteAllText("frame.txt", "0 100 100 40 60 153 50 80 0 0 1 4")    ' the injectors shut at 1000 rpm
+        Dim Expected As String = "1000|49.6|84.0|25.0|65.0|10.0|0.00|Cold Start On|WarmUp Off|Start Off|Throttle Open|A/C On|No Diag Codes"
+        Using Form As New Form1
+            Form.Show()
+            Assert.Contains(Expected, ReadUntilShown(Form, Expected))
+            Assert.Equal("0.0|0.0", Form.Controls("FuelRateInst").Text & "|" & Form.Controls("FuelRateAvg").Text)
+        End Using
     End Sub
 
     <Fact>
