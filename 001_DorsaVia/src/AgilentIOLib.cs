@@ -9,7 +9,7 @@ namespace DorsaVia {
   /// </summary>
   [ComImport()]
   [Guid("AFF8D8F4-CE0D-11D3-98BB-00108301CB39")]
-  [TypeLibType(((short)(TypeLibTypeFlags.FDispatchable)))]
+  [TypeLibType(TypeLibTypeFlags.FDispatchable)]
   [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
   public interface IIOEvents {
     
@@ -36,11 +36,11 @@ namespace DorsaVia {
   /// </summary>
   [ComImport()]
   [Guid("AFF8D8EE-CE0D-11D3-98BB-00108301CB39")]
-  [TypeLibType(((short)(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual)))]
+  [TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual)]
   public interface IIO : IComponent {
     
     [DispId(101)]
-    [TypeLibFunc(((short)(TypeLibFuncFlags.FHidden)))]
+    [TypeLibFunc(TypeLibFuncFlags.FHidden)]
     bool CanHandleConnectionName([In()] [MarshalAs(UnmanagedType.BStr)] string ConnectionName);
     
     [DispId(102)]
@@ -68,7 +68,7 @@ namespace DorsaVia {
                 [In()] [MarshalAs(UnmanagedType.BStr)] string Format = "K");
     
     [DispId(501)]
-    [TypeLibFunc(((short)(TypeLibFuncFlags.FHidden)))]
+    [TypeLibFunc(TypeLibFuncFlags.FHidden)]
     void Find([In()] [MarshalAs(UnmanagedType.BStr)] string Expression, out int Count, out System.Array Addresses);
     
     [DispId(111)]
@@ -103,11 +103,11 @@ namespace DorsaVia {
   /// </summary>
   [ComImport()]
   [Guid("AFF8D8FA-CE0D-11D3-98BB-00108301CB39")]
-  [TypeLibType(((short)(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual)))]
+  [TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual)]
   public interface IIOFile : IIO {
     
     [DispId(101)]
-    [TypeLibFunc(((short)(TypeLibFuncFlags.FHidden)))]
+    [TypeLibFunc(TypeLibFuncFlags.FHidden)]
     new bool CanHandleConnectionName([In()] [MarshalAs(UnmanagedType.BStr)] string ConnectionName);
     
     [DispId(102)]
@@ -128,7 +128,7 @@ namespace DorsaVia {
                 [In()] [MarshalAs(UnmanagedType.BStr)] string Format = "K");
     
     [DispId(501)]
-    [TypeLibFunc(((short)(TypeLibFuncFlags.FHidden)))]
+    [TypeLibFunc(TypeLibFuncFlags.FHidden)]
     new void Find([In()] [MarshalAs(UnmanagedType.BStr)] string Expression, out int Count, out System.Array Addresses);
     
     [DispId(111)]

@@ -11,7 +11,7 @@ namespace DorsaVia
 	/// the wrong native method.
 	/// </summary>
 	[ComImport]
-	[TypeLibType(4160)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("AFF8D8EF-CE0D-11D3-98BB-00108301CB39")]
 	public interface IIOGPIB : IIO
 	{
@@ -83,7 +83,7 @@ namespace DorsaVia
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(101)]
-		[TypeLibFunc(0x40)]
+		[TypeLibFunc(TypeLibFuncFlags.FHidden)]
 		bool CanHandleConnectionName([In] [MarshalAs(UnmanagedType.BStr)] string ConnectionName);
 
 		[MethodImpl(MethodImplOptions.InternalCall)]
@@ -129,7 +129,7 @@ namespace DorsaVia
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(501)]
-		[TypeLibFunc(0x40)]
+		[TypeLibFunc(TypeLibFuncFlags.FHidden)]
 		void Find([In] [MarshalAs(UnmanagedType.BStr)] string Expression, out int Count, out Array Addresses);
 
 		[DispId(109)]
@@ -423,7 +423,7 @@ namespace DorsaVia
 	/// ConnectToInstrument.
 	/// </summary>
 	[ComImport]
-	[TypeLibType(4160)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("AFF8D8F8-CE0D-11D3-98BB-00108301CB39")]
 	public interface IIOManager
 	{

@@ -342,9 +342,9 @@ namespace DATABASETREELib {
     /// </summary>
     [System.Runtime.InteropServices.ComImportAttribute()]
     [System.Runtime.InteropServices.GuidAttribute("EF298114-3E4A-482C-AF9D-CB53FD8D5563")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(34)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate | System.Runtime.InteropServices.TypeLibTypeFlags.FControl)]
     [System.Runtime.InteropServices.ComSourceInterfacesAttribute("DATABASETREELib._DDatabaseTreeEvents\0\0")]
-    [System.Runtime.InteropServices.ClassInterfaceAttribute(((short)(0)))]
+    [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     public class DatabaseTreeClass : _DDatabaseTree, DatabaseTree, _DDatabaseTreeEvents_Event {
         
         /// <summary>
@@ -378,12 +378,12 @@ namespace DATABASETREELib {
     }
     
     /// <summary>
-    /// Dispatch-only interface (InterfaceType 2), so calls are bound by DispId. The ids must match
+    /// Dispatch-only interface (InterfaceIsIDispatch), so calls are bound by DispId. The ids must match
     /// the control's type library, not the order of the declarations.
     /// </summary>
     [System.Runtime.InteropServices.ComImportAttribute()]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4112)))]
-    [System.Runtime.InteropServices.InterfaceTypeAttribute(((short)(2)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
+    [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     [System.Runtime.InteropServices.GuidAttribute("EF298112-3E4A-482C-AF9D-CB53FD8D5563")]
     public interface _DDatabaseTree {
         
@@ -403,8 +403,8 @@ namespace DATABASETREELib {
     /// Renumbering them or changing the BStr marshaling breaks the callbacks.
     /// </summary>
     [System.Runtime.InteropServices.ComImportAttribute()]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4096)))]
-    [System.Runtime.InteropServices.InterfaceTypeAttribute(((short)(2)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
+    [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     [System.Runtime.InteropServices.GuidAttribute("EF298113-3E4A-482C-AF9D-CB53FD8D5563")]
     public interface _DDatabaseTreeEvents {
         

@@ -16,7 +16,7 @@ namespace DATABASETREELib {
     /// named here on the control and hands every add and remove to it.
     /// </summary>
     [System.Runtime.InteropServices.ComEventInterfaceAttribute(typeof(_DDatabaseTreeEvents), typeof(_DDatabaseTreeEvents_EventProvider))]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public interface _DDatabaseTreeEvents_Event {
         

@@ -8,7 +8,7 @@ namespace MXCTRLLib
 	/// the numbering are left as declared.
 	/// </summary>
 	[ComImport]
-	[TypeLibType((short)0x1040)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("6209381C-5EC1-4CB2-8A73-51D80878D4E0")]
 	public interface ImxConfiguration
 	{

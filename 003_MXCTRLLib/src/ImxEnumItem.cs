@@ -7,7 +7,7 @@ namespace MXCTRLLib
 	/// COM-style enumerator over items. Clone gives an independent cursor, and Reset rewinds it.
 	/// </summary>
 	[ComImport]
-	[TypeLibType((short)0x1040)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("C6F9516A-834B-432A-8825-9EF1A5F7B53B")]
 	public interface ImxEnumItem
 	{

@@ -8,7 +8,7 @@ namespace MXCTRLLib
 	/// using an out parameter.
 	/// </summary>
 	[ComImport]
-	[TypeLibType((short)0x1040)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("8F0FD9CF-7B02-410F-A90A-04FC214EA95E")]
 	public interface ImxEnumItemAttribute
 	{

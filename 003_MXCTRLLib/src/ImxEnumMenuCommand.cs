@@ -8,7 +8,7 @@ namespace MXCTRLLib
 	/// enumerator.
 	/// </summary>
 	[ComImport]
-	[TypeLibType((short)0x1040)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("952504BF-2DEC-430D-97FB-AE113A178EBB")]
 	public interface ImxEnumMenuCommand
 	{

@@ -7,7 +7,7 @@ namespace MXCTRLLib
 	/// A single configuration item. Attributes are addressed by integer ID.
 	/// </summary>
 	[ComImport]
-	[TypeLibType((short)0x1040)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("377760B8-4925-49BB-A938-01AFDE84542D")]
 	public interface ImxItem
 	{

@@ -7,7 +7,7 @@ namespace MXCTRLLib
 	/// declared. No file gives its IID: this Guid is a new one, not the type library's.
 	/// </summary>
 	[ComImport]
-	[TypeLibType((short)0x1040)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("EC069343-DFDD-4535-A05A-034FAF35C2C9")]
 	public interface ImxItemAttribute
 	{

@@ -10,7 +10,7 @@ namespace MXCTRLLib
 	/// </summary>
 	[ComImport]
 	[Guid("FF0241C2-5DAC-4114-97BE-E407176BBACF")]
-	[TypeLibType((short)0x1040)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	public interface ImxItemAttributes : IEnumerable
 	{
 		[DispId(-4)]

@@ -9,7 +9,7 @@ namespace MXCTRLLib
 	/// collection.
 	/// </summary>
 	[ComImport]
-	[TypeLibType((short)0x1040)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("AB6A03DD-9290-41C5-AE0B-226112FAC9B8")]
 	public interface ImxItems : IEnumerable
 	{

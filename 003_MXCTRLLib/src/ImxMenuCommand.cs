@@ -8,7 +8,7 @@ namespace MXCTRLLib
 	/// </summary>
 	[ComImport]
 	[Guid("8A1ADCE5-A7A7-4E27-BF4B-EDCC284D9AE6")]
-	[TypeLibType((short)0x1040)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	public interface ImxMenuCommand
 	{
 		[DispId(3)]

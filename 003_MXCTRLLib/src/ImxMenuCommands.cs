@@ -9,7 +9,7 @@ namespace MXCTRLLib
 	/// </summary>
 	[ComImport]
 	[Guid("06E38D84-3B2C-4D53-98EB-80CD6CDD0389")]
-	[TypeLibType((short)0x1040)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	public interface ImxMenuCommands : IEnumerable
 	{
 		[DispId(-4)]

@@ -8,7 +8,7 @@ namespace MXCTRLLib
 	/// that text.
 	/// </summary>
 	[ComImport]
-	[TypeLibType((short)0x1040)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("D723F6C5-A009-498A-8107-F90B38C1D377")]
 	public interface ImxNIIM
 	{

@@ -8,7 +8,7 @@ namespace MXCTRLLib
 	/// A collection that can be enumerated, added to, and round-tripped through a string form.
 	/// </summary>
 	[ComImport]
-	[TypeLibType((short)0x1040)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("736AC296-28FA-460B-9F8E-B78EA794F508")]
 	public interface ImxNIIMs : IEnumerable
 	{

@@ -7,7 +7,7 @@ namespace MXCTRLLib
 	/// Views are selected either by a string ID or by an mxView value.
 	/// </summary>
 	[ComImport]
-	[TypeLibType((short)0x1040)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("9F4BA45A-93B8-49CC-B5B9-1D33243EE840")]
 	public interface ImxuViewer
 	{

@@ -2,16 +2,16 @@ namespace IBROWSEXLib {
     using System.Runtime.InteropServices;
     
     /// <summary>
-    /// Dispatch-only COM interface for the browser control: InterfaceType 2 is
-    /// InterfaceIsIDispatch, so every call goes through IDispatch::Invoke by DispId, and the DispId
-    /// values, not the declaration order, must match the type library. Renumbering a DispId
-    /// silently calls a different member or fails at runtime. TypeLibType 4112 combines the hidden
-    /// and dispatchable flags, so the type is not meant to be implemented in managed code.
+    /// Dispatch-only COM interface for the browser control: InterfaceIsIDispatch means every call
+    /// goes through IDispatch::Invoke by DispId, and the DispId values, not the declaration order,
+    /// must match the type library. Renumbering a DispId silently calls a different member or
+    /// fails at runtime. The type is hidden and dispatchable, so it is not meant to be implemented
+    /// in managed code.
     /// </summary>
     [System.Runtime.InteropServices.GuidAttribute("DAA4DFC3-10BC-11D2-9AE6-008048D99010")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4112)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.ComImportAttribute()]
-    [System.Runtime.InteropServices.InterfaceTypeAttribute(((short)(2)))]
+    [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DIBrowseX {
         
         /// <summary>
