@@ -24,25 +24,8 @@ namespace DorsaVia {
         /// </summary>
         private void Init() {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint tmpConnectionPoint = null;
-            // Interface ID of the event interface whose connection point is requested; bytes are
-            // in Guid byte-array order.
-            System.Guid tmpIID = new System.Guid(new byte[] {
-                        244,
-                        216,
-                        248,
-                        175,
-                        13,
-                        206,
-                        211,
-                        17,
-                        152,
-                        187,
-                        0,
-                        16,
-                        131,
-                        1,
-                        203,
-                        57});
+            // Interface ID of the event interface whose connection point is requested.
+            System.Guid tmpIID = typeof(DorsaVia.IIOEvents).GUID;
             // Throws if the container has no connection point for this IID, leaving the provider
             // uninitialised.
             this.m_ConnectionPointContainer.FindConnectionPoint(ref tmpIID, out tmpConnectionPoint);

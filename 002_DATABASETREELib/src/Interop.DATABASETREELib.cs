@@ -92,7 +92,7 @@ namespace DATABASETREELib {
         /// </summary>
         private void Init() {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint tmpConnectionPoint = null;
-            System.Guid tmpIID = new System.Guid(new byte[] { 19, 129, 41, 239, 74, 62, 44, 72, 175, 157, 203, 83, 253, 141, 85, 99 });
+            System.Guid tmpIID = typeof(_DDatabaseTreeEvents).GUID;
             this.m_ConnectionPointContainer.FindConnectionPoint(ref tmpIID, out tmpConnectionPoint);
             this.m_ConnectionPoint = tmpConnectionPoint;
             // A fresh list is made on every Init, so helpers from an earlier connection never mix

@@ -50,15 +50,9 @@ namespace MXCTRLLib
 		private void Init()
 		{
 			System.Runtime.InteropServices.ComTypes.IConnectionPoint pCP = null;
-			Guid guid;
-			byte[] guidBytes = new byte[16]
-			{
-				160, 77, 154, 146, 31, 82, 44, 64, 159, 203,
-				15, 55, 53, 27, 54, 39
-			};
-			guid = new Guid(guidBytes);
+			Guid guid = typeof(_ImxuViewerEvents).GUID;
 			m_ConnectionPointContainer.FindConnectionPoint(ref guid, out pCP);
-			m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)pCP;
+			m_ConnectionPoint = pCP;
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 

@@ -24,12 +24,11 @@ namespace IBROWSEXLib {
     /// </summary>
     private void Init() {
       IConnectionPoint pCP = null;
-      Guid g = new Guid(new byte[] { 0xc4, 0xdf, 0xa4, 0xda, 0xbc, 0x10,
-          0xd2, 0x11, 0x9a, 0xe6, 0x0, 0x80, 0x48, 0xd9, 0x90, 0x10 });
+      Guid g = typeof(_DIBrowseXEvents).GUID;
       // The container from the constructor is kept for the object's lifetime so that this lookup
       // can be repeated after a full release.
       m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-      m_ConnectionPoint = (IConnectionPoint)pCP;
+      m_ConnectionPoint = pCP;
       m_aEventSinkHelpers = new System.Collections.ArrayList();
     }
 
