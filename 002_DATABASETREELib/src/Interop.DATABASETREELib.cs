@@ -26,30 +26,30 @@ namespace DATABASETREELib {
         /// Called by the control with the server name. When no handler is stored, the call returns
         /// without doing anything.
         /// </summary>
-        public void New(string a) {
+        public void New(string ServerName) {
             if ((this.m_NewDelegate != null)) {
-                this.m_NewDelegate(a);
+                this.m_NewDelegate(ServerName);
             }
         }
 
-        public void Properties(string a) {
+        public void Properties(string ServerName) {
             if ((this.m_PropertiesDelegate != null)) {
-                this.m_PropertiesDelegate(a);
+                this.m_PropertiesDelegate(ServerName);
             }
         }
 
-        public void Delete(string a) {
+        public void Delete(string ServerName) {
             if ((this.m_DeleteDelegate != null)) {
-                this.m_DeleteDelegate(a);
+                this.m_DeleteDelegate(ServerName);
             }
         }
 
         /// <summary>
         /// Arguments are forwarded in the control's order: typ first, then the server name.
         /// </summary>
-        public void doubleClick(string a, string b) {
+        public void doubleClick(string typ, string ServerName) {
             if ((this.m_doubleClickDelegate != null)) {
-                this.m_doubleClickDelegate(a, b);
+                this.m_doubleClickDelegate(typ, ServerName);
             }
         }
 
@@ -57,9 +57,9 @@ namespace DATABASETREELib {
         /// The first argument is the new name and the second is the old one, following the
         /// interface's parameter names ServerName and oldServerName.
         /// </summary>
-        public void Rename(string a, string b) {
+        public void Rename(string ServerName, string oldServerName) {
             if ((this.m_RenameDelegate != null)) {
-                this.m_RenameDelegate(a, b);
+                this.m_RenameDelegate(ServerName, oldServerName);
             }
         }
 

@@ -20,11 +20,11 @@ namespace MXCTRLLib
 		/// A null delegate is skipped, so a callback arriving before the delegate is set does
 		/// nothing.
 		/// </summary>
-		public void SelectionChanged(string a)
+		public void SelectionChanged(string newSelection)
 		{
 			if (m_SelectionChangedDelegate != null)
 			{
-				m_SelectionChangedDelegate(a);
+				m_SelectionChangedDelegate(newSelection);
 			}
 		}
 
