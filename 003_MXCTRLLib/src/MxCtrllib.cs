@@ -46,7 +46,7 @@ namespace MXCTRLLib
         public virtual extern event _ImxuViewerEvents_SelectionChangedEventHandler SelectionChanged;
     }
 
-    #region Helper Interfaces
+    #region Event interface
     /// <summary>
     /// Dispatch-only source interface. The control raises SelectionChanged through IDispatch using
     /// DispId 1.
@@ -70,7 +70,7 @@ namespace MXCTRLLib
     }
     #endregion
 
-    #region Event interface
+    #region Event handler delegate
     /// <summary>
     /// Managed handler shape for SelectionChanged. It is kept out of COM visibility because it is
     /// only used on the .NET side.
