@@ -38,9 +38,9 @@ namespace DorsaVia {
         /// Runs on the COM source's thread; when no SRQ handler is attached to this helper the
         /// event is dropped silently.
         /// </summary>
-        public void SRQ(string source, byte status) {
+        public void SRQ(string source, byte statusByte) {
             if ((this.m_SRQDelegate != null)) {
-                this.m_SRQDelegate(source, status);
+                this.m_SRQDelegate(source, statusByte);
             }
         }
         
@@ -48,9 +48,9 @@ namespace DorsaVia {
         /// Each helper carries only one of the four delegates, so the other three events reach this
         /// helper and are ignored here.
         /// </summary>
-        public void Error(string source, string message, int code, string detail) {
+        public void Error(string source, string errorMessage, int errorCode, string location) {
             if ((this.m_ErrorDelegate != null)) {
-                this.m_ErrorDelegate(source, message, code, detail);
+                this.m_ErrorDelegate(source, errorMessage, errorCode, location);
             }
         }
         
@@ -65,12 +65,12 @@ namespace DorsaVia {
         }
         
         /// <summary>
-        /// The data argument is passed through as received; this helper neither copies nor inspects
-        /// it.
+        /// The secondary argument is passed through as received; this helper neither copies nor
+        /// inspects it.
         /// </summary>
-        public void BusInterrupt(string source, int reason, object data) {
+        public void BusInterrupt(string source, int interrupt, object secondary) {
             if ((this.m_BusInterruptDelegate != null)) {
-                this.m_BusInterruptDelegate(source, reason, data);
+                this.m_BusInterruptDelegate(source, interrupt, secondary);
             }
         }
         
